@@ -110,7 +110,7 @@ L0:     MsgBox("请先复制好图片至剪贴板")
 
     
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-
+        TextBox1.Text = ""
     End Sub
 
     ''' <summary>
