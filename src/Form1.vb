@@ -90,8 +90,8 @@ L0:     MsgBox("请先复制好图片至剪贴板")
 
     Private Sub TextBox1_DoubleClick(sender As Object, e As EventArgs) Handles TextBox1.DoubleClick
         Beep()
-        ' Earlier copy notices are dropped so they don't reach the clipboard.
-        My.Computer.Clipboard.SetText(Replace(Replace(Replace(Replace(TextBox1.Text, "获取数据为(", ""), ").", ""), ", ", vbTab), "数据复制至剪贴板完成！", ""))
+        ' Data labels and earlier copy notices are dropped so they don't reach the clipboard.
+        My.Computer.Clipboard.SetText(Replace(Replace(Replace(Replace(TextBox1.Text, "获取数据为:", ""), ").", ""), ", ", vbTab), "数据复制至剪贴板完成！", ""))
         TextBox1.AppendText(vbCrLf & "数据复制至剪贴板完成！")
 
     End Sub

@@ -91,14 +91,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub DoubleClickCopiesTheLogLessCopyNotices()
+    Public Sub DoubleClickCopiesTheLogLessDataLabelsAndCopyNotices()
         Calibrate()
         ClickAt(200, 150)
         Dim read = Log
         Raise("TextBox1", "OnDoubleClick", EventArgs.Empty)
         Assert.Equal(read & vbCrLf & "数据复制至剪贴板完成！", Log)
         Raise("TextBox1", "OnDoubleClick", EventArgs.Empty)
-        Assert.Equal(read & vbCrLf, Clipboard.GetText())
+        Assert.Equal(read.Replace("获取数据为:", "") & vbCrLf, Clipboard.GetText())
+        Assert.EndsWith("Y值" & vbCrLf & vbTab & "5" & vbTab & "10" & vbCrLf, Clipboard.GetText())
     End Sub
 
     <Fact>
