@@ -50,7 +50,7 @@ L0:     MsgBox("请先复制好图片至剪贴板")
                 Button1.Enabled = True
                 Button2.Enabled = True
                 zx = Val(TextBox3.Text) - Val(TextBox2.Text)
-                zy = Val(TextBox5.Text) - -Val(TextBox4.Text)
+                zy = Val(TextBox5.Text) - Val(TextBox4.Text)
                 TextBox1.AppendText(vbCrLf & "校准完成:" & vbTab & "横坐标" & vbTab & "Y值")
                 getdata = True
             End If
